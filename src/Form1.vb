@@ -961,9 +961,9 @@ Public Class Form1
                     Form3.fNameBox3.Text = myNewFName
                     Dim tmpDest As String = B02_Read.set003 'preference folder
                     If Not Directory.Exists(tmpDest) Then
-                        Form3.FileBox3.Text = Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop) & "\" & myNewFName & "." & myNewExt 'param2 string
+                        Form3.FileBox3.Text = Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop) & Path.DirectorySeparatorChar & myNewFName & "." & myNewExt 'param2 string
                     Else
-                        Form3.FileBox3.Text = tmpDest & "\" & myNewFName & "." & myNewExt 'param2 string
+                        Form3.FileBox3.Text = tmpDest & Path.DirectorySeparatorChar & myNewFName & "." & myNewExt 'param2 string
                     End If
 
                     Form3.IndexBox3.Text = IndexBox1.Text

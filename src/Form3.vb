@@ -113,16 +113,16 @@ Public Class Form3
 #Region "export"
     Private Sub RadioButtonB1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonB1.CheckedChanged
         ' Keeps FileBox3 as folder\name.ext and ExtBox3 in step with the chosen format.
-        FileBox3.Text = FolderBox3.Text & "\" & fNameBox3.Text & ".bmp" : ExtBox3.Text = "bmp"
+        FileBox3.Text = FolderBox3.Text & Path.DirectorySeparatorChar & fNameBox3.Text & ".bmp" : ExtBox3.Text = "bmp"
     End Sub
     Private Sub RadioButtonB2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonB2.CheckedChanged
-        FileBox3.Text = FolderBox3.Text & "\" & fNameBox3.Text & ".jpg" : ExtBox3.Text = "jpg"
+        FileBox3.Text = FolderBox3.Text & Path.DirectorySeparatorChar & fNameBox3.Text & ".jpg" : ExtBox3.Text = "jpg"
     End Sub
     Private Sub RadioButtonB3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonB3.CheckedChanged
-        FileBox3.Text = FolderBox3.Text & "\" & fNameBox3.Text & ".png" : ExtBox3.Text = "png"
+        FileBox3.Text = FolderBox3.Text & Path.DirectorySeparatorChar & fNameBox3.Text & ".png" : ExtBox3.Text = "png"
     End Sub
     Private Sub RadioButtonB4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonB4.CheckedChanged
-        FileBox3.Text = FolderBox3.Text & "\" & fNameBox3.Text & ".tif" : ExtBox3.Text = "tif"
+        FileBox3.Text = FolderBox3.Text & Path.DirectorySeparatorChar & fNameBox3.Text & ".tif" : ExtBox3.Text = "tif"
     End Sub
 
     Private Sub SelectButtonB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectButtonB1.Click
