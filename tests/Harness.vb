@@ -20,7 +20,7 @@ Module Harness
                                  Catch ex As Exception
                                      failure = ex
                                  Finally
-                                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                     For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
                                          f.Dispose()
                                      Next
                                  End Try
@@ -72,7 +72,7 @@ Module Harness
     Public Sub Pump(Optional ByVal ms As Integer = 300)
         Dim stopAt As Date = Date.Now.AddMilliseconds(ms)
         While Date.Now < stopAt
-            Application.DoEvents()
+            System.Windows.Forms.Application.DoEvents()
             Thread.Sleep(10)
         End While
     End Sub
@@ -81,7 +81,7 @@ Module Harness
     Public Sub Answer(ByVal act As Action(Of Form))
         Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               Dim dlg As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal)
+                               Dim dlg As Form = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal)
                                If dlg Is Nothing Then Exit Sub
                                t.Stop()
                                act(dlg)
@@ -120,6 +120,17 @@ Module Harness
         f.OpenToolStripMenuItem.PerformClick()
         Pump()
         Return img
+    End Function
+
+    ''' <summary>The Export window for a blue-framed red picture, exporting to Home/out.</summary>
+    Public Function ExportWindow(ByVal frame As Integer) As Form3
+        Dim f = Start()
+        OpenImage(f, frame)
+        MyProject.Forms.Form2.ComboBox2a.SelectedIndex = 7
+        B02_Read.set003 = Directory.CreateDirectory(Path.Combine(Home, "out")).FullName
+        f.ExportToolStripMenuItem.PerformClick()
+        Pump()
+        Return MyProject.Forms.Form3
     End Function
 
     Public Function ReadNode(ByVal name As String) As String

@@ -167,22 +167,17 @@ Public Class JobTests
     <Fact>
     Public Sub Job09_ExportWritesTheFramedPicture()
         Run(Sub()
-                Dim f = Start()
-                OpenImage(f, 0)
-                MyProject.Forms.Form2.ComboBox2a.SelectedIndex = 7
-                B02_Read.set003 = Home
-                f.ExportToolStripMenuItem.PerformClick()
-                Pump()
-                Dim export = MyProject.Forms.Form3
-                Assert.True(export.ExportButton3.Enabled)
-                Answer(Sub(d)
-                           Console.WriteLine("MODAL " & d.Text & " " & d.GetType().Name & " file=" & export.FileBox3.Text)
-                           d.Close()
-                       End Sub)
+                Dim export = ExportWindow(0)
                 export.ExportButton3.PerformClick()
-                Using saved As New Bitmap(Path.Combine(Home, "cat.png"))
+                Using saved As New Bitmap(Path.Combine(Home, "out", "cat.png"))
                     Assert.Equal(Color.Blue.ToArgb(), saved.GetPixel(0, 0).ToArgb())
                     Assert.Equal(Color.Red.ToArgb(), saved.GetPixel(30, 20).ToArgb())
+                End Using
+                export.RadioButtonB4.Checked = True
+                Assert.Equal(Path.Combine(Home, "out", "cat.tif"), export.FileBox3.Text)
+                export.ExportButton3.PerformClick()
+                Using saved As Image = Image.FromFile(export.FileBox3.Text)
+                    Assert.Equal(Imaging.ImageFormat.Tiff, saved.RawFormat)
                 End Using
             End Sub)
     End Sub
@@ -252,19 +247,51 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_EditInTheExportWindow()
+    Public Sub Job13_EditInThePropertiesAndExportWindows()
         Run(Sub()
                 Dim f = Start()
-                OpenImage(f, 0)
+                OpenImage(f, 1)
+                Dim props = MyProject.Forms.Form2
+                props.ActiveControl = props.ValueBox2
+                Pump()
+                props.SelectAllToolStripMenuItem.PerformClick()
+                props.CutToolStripMenuItem.PerformClick()
+                Assert.Equal("", props.ValueBox2.Text)
+                props.PasteToolStripMenuItem.PerformClick()
+                Assert.Equal("20", props.ValueBox2.Text)
+
                 f.ExportToolStripMenuItem.PerformClick()
                 Dim export = MyProject.Forms.Form3
                 export.ActiveControl = export.fNameBox3
+                Pump()
                 export.SelectAllToolStripMenuItem.PerformClick()
                 export.CopyToolStripMenuItem.PerformClick()
                 export.ActiveControl = export.ExtBox3
+                Pump()
                 export.SelectAllToolStripMenuItem.PerformClick()
                 export.PasteToolStripMenuItem.PerformClick()
                 Assert.Equal("cat", export.ExtBox3.Text)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job14_ExitEndsTheProgram()
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QuickKut.Tests.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p As Process = Process.Start(psi)
+            Assert.True(p.WaitForExit(30000), "File > Exit did not end the program")
+            Assert.Contains("behind the check", p.StandardOutput.ReadToEnd())
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
+    ''' <summary>Job 14's program: started behind the check, it clicks File > Exit.</summary>
+    <STAThread>
+    Public Shared Sub Main()
+        Dim f = Start()
+        Console.WriteLine("behind the check")
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub() f.QuitToolStripMenuItem.PerformClick()
+        t.Start()
+        System.Windows.Forms.Application.Run()
     End Sub
 End Class
