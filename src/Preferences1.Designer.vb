@@ -110,6 +110,7 @@ Partial Class Preferences1
         Me.RadioButtonP1.AutoSize = True
         Me.RadioButtonP1.Location = New System.Drawing.Point(20, 20)
         Me.RadioButtonP1.Name = "RadioButtonP1"
+        Me.RadioButtonP1.Size = New System.Drawing.Size(48, 17)
         Me.RadioButtonP1.Text = "BMP"
         '
         'RadioButtonP2
@@ -117,6 +118,7 @@ Partial Class Preferences1
         Me.RadioButtonP2.AutoSize = True
         Me.RadioButtonP2.Location = New System.Drawing.Point(100, 20)
         Me.RadioButtonP2.Name = "RadioButtonP2"
+        Me.RadioButtonP2.Size = New System.Drawing.Size(52, 17)
         Me.RadioButtonP2.Text = "JPEG"
         '
         'RadioButtonP3
@@ -124,6 +126,7 @@ Partial Class Preferences1
         Me.RadioButtonP3.AutoSize = True
         Me.RadioButtonP3.Location = New System.Drawing.Point(180, 20)
         Me.RadioButtonP3.Name = "RadioButtonP3"
+        Me.RadioButtonP3.Size = New System.Drawing.Size(48, 17)
         Me.RadioButtonP3.Text = "PNG"
         '
         'RadioButtonP4
@@ -131,6 +134,7 @@ Partial Class Preferences1
         Me.RadioButtonP4.AutoSize = True
         Me.RadioButtonP4.Location = New System.Drawing.Point(260, 20)
         Me.RadioButtonP4.Name = "RadioButtonP4"
+        Me.RadioButtonP4.Size = New System.Drawing.Size(47, 17)
         Me.RadioButtonP4.Text = "TIFF"
         '
         'CheckBoxP5
