@@ -23,7 +23,6 @@ Module Harness
                                      For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
                                          f.Dispose()
                                      Next
-                                     If Directory.Exists(Home) Then Directory.Delete(Home, True)
                                  End Try
                              End Sub)
         ui.SetApartmentState(ApartmentState.STA)
