@@ -7,7 +7,7 @@ Imports System.Xml
 ''' </summary>
 Module B01_Create
     Public Sub CreateSettings()
-        Form1.settingsxml = Path.GetFullPath(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\" & Form1.CompanyFolder & "\" & Form1.AppFolder & "\" & "settings.xml")
+        Form1.settingsxml = Path.GetFullPath(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\" & Form1.CompanyFolder & "\" & Form1.AppFolder & "\settings.xml")
         If Not File.Exists(Form1.settingsxml) Then
             ' set003 "0" is the Desktop and set004 "3" is png; every other setting is off.
             Dim xmlDoc As XmlDocument = New XmlDocument
