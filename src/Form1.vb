@@ -1021,7 +1021,7 @@ Public Class Form1
 
 #Region "Other functions"
     Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
-        Application.Exit()
+        Me.Close()
     End Sub
 
     'Edit

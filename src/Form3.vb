@@ -273,6 +273,8 @@ gosave:
             Label1.Visible = True
             ' set006 = "1" keeps the warning hidden, but ExistBox1 is still set above.
             If set006 = "1" Then Timer2.Enabled = False : Label1.Visible = False
+        Else
+            ExistBox1.Text = "0" : Timer2.Enabled = False : Label1.Visible = False
         End If
     End Sub
 

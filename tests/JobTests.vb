@@ -173,9 +173,20 @@ Public Class JobTests
                     Assert.Equal(Color.Blue.ToArgb(), saved.GetPixel(0, 0).ToArgb())
                     Assert.Equal(Color.Red.ToArgb(), saved.GetPixel(30, 20).ToArgb())
                 End Using
+                Pump()
+                Assert.True(export.Label1.Visible)
+                ' A format whose file does not exist takes the warning away, and Export does not ask.
                 export.RadioButtonB4.Checked = True
                 Assert.Equal(Path.Combine(Home, "out", "cat.tif"), export.FileBox3.Text)
+                Pump()
+                Assert.False(export.Label1.Visible)
+                Dim asked As Boolean = False
+                Answer(Sub(d)
+                           asked = True
+                           Find(Of Button)(d, "Yes").PerformClick()
+                       End Sub)
                 export.ExportButton3.PerformClick()
+                Assert.False(asked)
                 Using saved As Image = Image.FromFile(export.FileBox3.Text)
                     Assert.Equal(Imaging.ImageFormat.Tiff, saved.RawFormat)
                 End Using
@@ -276,22 +287,28 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job14_ExitEndsTheProgram()
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QuickKut.Tests.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QuickKut.Tests.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using p As Process = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            Dim errors = p.StandardError.ReadToEndAsync()
             Assert.True(p.WaitForExit(30000), "File > Exit did not end the program")
-            Assert.Contains("behind the check", p.StandardOutput.ReadToEnd())
+            Assert.Contains("Properties open", output.Result)
+            Assert.DoesNotContain("Exception", output.Result & errors.Result)
+            Assert.DoesNotContain("ended without", output.Result)
             Assert.Equal(0, p.ExitCode)
         End Using
     End Sub
 
-    ''' <summary>Job 14's program: started behind the check, it clicks File > Exit.</summary>
+    ''' <summary>Job 14's program: started behind the check, it opens a picture, then clicks File > Exit, the main window running as My.Application runs it.</summary>
     <STAThread>
     Public Shared Sub Main()
         Dim f = Start()
-        Console.WriteLine("behind the check")
+        OpenImage(f, 0)
+        If MyProject.Forms.Form2.Visible Then Console.WriteLine("Properties open")
         Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
         AddHandler t.Tick, Sub() f.QuitToolStripMenuItem.PerformClick()
         t.Start()
-        System.Windows.Forms.Application.Run()
+        System.Windows.Forms.Application.Run(f)
+        Console.WriteLine("ended without Form1_FormClosed")
     End Sub
 End Class
