@@ -197,16 +197,17 @@ Public Class Form1
                 PictureBox1.Refresh()
 
                 ' The ellipse spans the whole image from (0,0). The round rectangle keeps the full
-                ' size with a 20 px corner.
+                ' size with a 20 px corner, which ctrl1 and ctrl2 hold for either frame, so a switch
+                ' to the round rectangle later starts its slider there.
                 If IndexBox1.Text = "0" Then
-                    ctrl1 = 0
-                    ctrl2 = 0
+                    ctrl1 = 20
+                    ctrl2 = 20
                     ctrl3 = SourceImage.Width
                     ctrl4 = SourceImage.Height
-                    PictureBox1.Image = Rescale(xEllipse(SourceImage, ctrl1, ctrl2, ctrl3, ctrl4, InterpolationMode.HighQualityBicubic), CInt(WidthBox1.Text), CInt(HeightBox1.Text), InterpolationMode.HighQualityBicubic)
+                    PictureBox1.Image = Rescale(xEllipse(SourceImage, 0, 0, ctrl3, ctrl4, InterpolationMode.HighQualityBicubic), CInt(WidthBox1.Text), CInt(HeightBox1.Text), InterpolationMode.HighQualityBicubic)
                     ' The preview is fitted into Form2.Panel2, and PictureBox2 is then resized to
                     ' the fitted image.
-                    Form2.PictureBox2.Image = Rescale(xEllipse(SourceImage, ctrl1, ctrl2, ctrl3, ctrl4, InterpolationMode.HighQualityBicubic), Form2.Panel2.Width, Form2.Panel2.Height, InterpolationMode.HighQualityBicubic)
+                    Form2.PictureBox2.Image = Rescale(xEllipse(SourceImage, 0, 0, ctrl3, ctrl4, InterpolationMode.HighQualityBicubic), Form2.Panel2.Width, Form2.Panel2.Height, InterpolationMode.HighQualityBicubic)
                     Form2.PictureBox2.Width = Form2.PictureBox2.Image.Width
                     Form2.PictureBox2.Height = Form2.PictureBox2.Image.Height
                 ElseIf IndexBox1.Text = "1" Then
@@ -220,6 +221,7 @@ Public Class Form1
                     Form2.PictureBox2.Width = Form2.PictureBox2.Image.Width
                     Form2.PictureBox2.Height = Form2.PictureBox2.Image.Height
                 End If
+                SourceImage.Dispose()
 
                 ' Form2Box1 "1" marks Form2 as already shown. On the first show, Form2 goes to the
                 ' saved Form2LBox1/Form2TBox1 position. Without a saved position it sits at the
@@ -273,6 +275,8 @@ Public Class Form1
                 MsgBox(AppTitle & " cannot locate the selected file.")
             Catch ex As System.IO.FileLoadException
                 MsgBox(AppTitle & " cannot load the selected file.")
+            Catch ex As OutOfMemoryException
+                MsgBox(AppTitle & " cannot load the selected file.")
             Catch ex As Exception
             End Try
 
@@ -297,6 +301,9 @@ Public Class Form1
         Dim imgRegion As New Region(imgPath)
         tmpGraphic.Clip = imgRegion
         tmpGraphic.DrawImage(Source, tmpGraphic.VisibleClipBounds)
+        tmpGraphic.Dispose()
+        imgRegion.Dispose()
+        imgPath.Dispose()
 
         Return tmpResImage
 
@@ -329,6 +336,9 @@ Public Class Form1
         tmpGraphic.Clip = imgRegion
         'to complet the expression we draw the source image in the resulting one
         tmpGraphic.DrawImage(Source, tmpGraphic.VisibleClipBounds)
+        tmpGraphic.Dispose()
+        imgRegion.Dispose()
+        imgPath.Dispose()
 
         Return tmpResImage
     End Function
@@ -337,7 +347,8 @@ Public Class Form1
     ''' Fits Source inside SizeW x SizeH without changing its aspect ratio. The axis with the larger
     ''' ratio gets the full target size and the other axis is scaled to match. Example: 400x200 into
     ''' 100x100 gives ratios 4 and 2, so the result is 100 wide and 200 * 0.25 = 50 high. Equal
-    ''' ratios take the target size exactly.
+    ''' ratios take the target size exactly. Source, a frame just drawn by xEllipse or xRoundRect, is
+    ''' released once it is scaled.
     ''' </summary>
     Private Function Rescale(ByVal Source As Drawing.Image, ByVal SizeW As Integer, ByVal SizeH As Integer, Optional ByVal Quality As System.Drawing.Drawing2D.InterpolationMode = InterpolationMode.HighQualityBicubic) As Drawing.Image
 
@@ -369,6 +380,8 @@ Public Class Form1
         Dim tmpGraphic As Graphics = Graphics.FromImage(tmpResImage)
         tmpGraphic.InterpolationMode = Quality
         tmpGraphic.DrawImage(Source, tmpSize)
+        tmpGraphic.Dispose()
+        Source.Dispose()
 
         Return tmpResImage
 
@@ -469,6 +482,8 @@ Public Class Form1
         If myFName <> "" Then
             Try
                 Dim SourceImage As Image = Image.FromFile(myFName)
+                Dim OldImage1 As Image = PictureBox1.Image
+                Dim OldImage2 As Image = Form2.PictureBox2.Image
                 PictureBox1.Refresh()
 
                 'Changes for 1.1.2b
@@ -483,6 +498,9 @@ Public Class Form1
                     PictureBox1.BackColor = Form2.cPictureBox2b.BackColor
                     Form2.PictureBox2.BackColor = Form2.cPictureBox2b.BackColor
                 End If
+                SourceImage.Dispose()
+                If OldImage1 IsNot PictureBox1.Image Then OldImage1.Dispose()
+                If OldImage2 IsNot Form2.PictureBox2.Image Then OldImage2.Dispose()
 
             Catch ex As Exception
 

@@ -160,14 +160,15 @@ Public Class Form3
         If set005 = "1" Then GoTo gosave
         If MessageBox.Show("There already exists a file with the same name.  Overwrite this file?", "Confirm Closing", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
 gosave:
+        Dim img1 As Image = Nothing
         Try
-            Dim img1 As Image = Image.FromFile(SourceBox3.Text)
+            img1 = Image.FromFile(SourceBox3.Text)
             Dim img2 As New Bitmap(img1.Width, img1.Height)
-            If IndexBox3.Text = "0" Then img2 = CType(xEllipse(img1, 0, 0, img1.Width, img1.Height, System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic), Bitmap)
+            If IndexBox3.Text = "0" Then img2.Dispose() : img2 = CType(xEllipse(img1, 0, 0, img1.Width, img1.Height, System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic), Bitmap)
             ' ValueBox3a is passed as the corner diameter. Non-numeric text makes CInt throw,
             ' which lands in the Catch below. Any index other than "0" or "1" leaves img2 as the
             ' blank bitmap from the line above.
-            If IndexBox3.Text = "1" Then img2 = CType(xRoundRect(img1, CInt(ValueBox3a.Text), CInt(ValueBox3a.Text), img1.Width, img1.Height, System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic), Bitmap)
+            If IndexBox3.Text = "1" Then img2.Dispose() : img2 = CType(xRoundRect(img1, CInt(ValueBox3a.Text), CInt(ValueBox3a.Text), img1.Width, img1.Height, System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic), Bitmap)
             ' Transparent mode saves the clipped bitmap as is, so pixels outside the shape keep
             ' whatever alpha the clip left them.
             If CheckBox1.Checked = True Then
@@ -202,7 +203,8 @@ gosave:
             Else : img3.Save(FileBox3.Text, Imaging.ImageFormat.Png)
             End If
             img1.Dispose() : img2.Dispose() : g.Dispose() : img3.Dispose()
-        Catch ex As Exception : MsgBox("An error has occured, and " & Form1.AppTitle & " is unable to create a new image.") : End Try
+        Catch ex As Exception : If img1 IsNot Nothing Then img1.Dispose()
+            MsgBox("An error has occured, and " & Form1.AppTitle & " is unable to create a new image.") : End Try
     End Sub
 
     ''' <summary>
@@ -216,7 +218,7 @@ gosave:
         Dim gp As New GraphicsPath(), R As Rectangle = New Rectangle(Value1, Value2, Value3, Value4) : gp.AddEllipse(R)
         ' DrawImage fills VisibleClipBounds, the clip's bounding box within the bitmap, so the
         ' source is scaled into that box.
-        With g : .Clip = New Region(gp) : .DrawImage(Source, .VisibleClipBounds) : End With : Return dst
+        With g : .Clip = New Region(gp) : .DrawImage(Source, .VisibleClipBounds) : End With : g.Dispose() : gp.Dispose() : Return dst
     End Function
 
     ''' <summary>
@@ -235,7 +237,7 @@ gosave:
         gp.AddArc(New Rectangle(Value3 - (Value1 - 1), 0, Value1, Value1), -90, 90)
         gp.AddArc(New Rectangle(Value3 - (Value1 - 1), Value4 - (Value1 - 1), Value1, Value1), 0, 90)
         gp.AddArc(New Rectangle(0, Value4 - (Value1 - 1), Value1, Value1), 90, 90) : gp.CloseFigure()
-        With g : .Clip = New Region(gp) : .DrawImage(Source, .VisibleClipBounds) : End With : Return dst
+        With g : .Clip = New Region(gp) : .DrawImage(Source, .VisibleClipBounds) : End With : g.Dispose() : gp.Dispose() : Return dst
     End Function
 #End Region
 

@@ -31,6 +31,12 @@ Public Class JobTests
                 Assert.Equal("900", ReadNode("WinWidth"))
                 Assert.Equal("600", ReadNode("WinHeight"))
                 Assert.Equal("Canvas size: 860 x 500 px", f.Label3.Text)
+                ' With a picture open, a resize redraws it and lets the picture shown before go.
+                OpenImage(f, 0)
+                Dim before As Image = f.PictureBox1.Image
+                f.Size = New Size(950, 650)
+                Assert.NotSame(before, f.PictureBox1.Image)
+                Assert.Throws(Of ArgumentException)(Function() before.Width)
             End Sub)
     End Sub
 
@@ -46,6 +52,11 @@ Public Class JobTests
                 f.ListView1.Items(1).Selected = False
                 Assert.Equal("Please select a frame", f.Label1.Text)
                 Assert.False(f.OpenToolStripMenuItem.Enabled)
+                ' Opened with the ellipse, then the round rectangle picked: its corner slider is set up.
+                OpenImage(f, 0)
+                f.ListView1.Items(1).Selected = True
+                Assert.Equal(20, MyProject.Forms.Form2.TrackBar2.Value)
+                Assert.Equal("Max: 40", MyProject.Forms.Form2.Label2.Text)
             End Sub)
     End Sub
 
