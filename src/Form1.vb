@@ -475,7 +475,7 @@ Public Class Form1
 
     'Advanced Functions
 
-    Public Sub myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+    Public Sub myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         ' An empty myFName means no image is open yet, so there is nothing to redraw. Every
         ' resize, scroll and splitter event routes here, and each call reloads the file and
         ' renders both views. Errors are dropped without a message.
@@ -597,7 +597,7 @@ Public Class Form1
 
         'Change position of main picture
         If Form2Box1.Text = "1" Then
-            myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+            myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         End If
     End Sub
 
@@ -690,36 +690,36 @@ Public Class Form1
 
         'Change position of main picture
         If Form2Box1.Text = "1" Then
-            myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+            myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         End If
 
     End Sub
 
     Private Sub Panel1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Panel1.Scroll
         If Form2Box1.Text = "1" Then
-            myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+            myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         End If
     End Sub
 
     Private Sub SplitContainer1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainer1.SplitterMoved
         If Form2Box1.Text = "1" Then
-            myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+            myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         End If
     End Sub
     Private Sub SplitContainer1_SplitterMoving(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterCancelEventArgs) Handles SplitContainer1.SplitterMoving
         If Form2Box1.Text = "1" Then
-            myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+            myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         End If
     End Sub
     Private Sub Panel2_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
         If Form2Box1.Text = "1" Then
-            myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+            myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         End If
     End Sub
 
     Private Sub SplitContainer1_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SplitContainer1.SizeChanged
         If Form2Box1.Text = "1" Then
-            myRefersh() 'instead of re-opening myself, i will let my feature paint it automatically...
+            myRefresh() 'instead of re-opening myself, i will let my feature paint it automatically...
         End If
     End Sub
 #End Region

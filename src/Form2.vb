@@ -113,9 +113,9 @@ Public Class Form2
         ' The box mirrors the slider so that Timer1 treats the shown text as valid and leaves it
         ' alone.
         ValueBox2.Text = TrackBar2.Value
-        ' ctrl1 is assigned before myRefersh is called.
+        ' ctrl1 is assigned before myRefresh is called.
         Form1.ctrl1 = TrackBar2.Value
-        Form1.myRefersh()
+        Form1.myRefresh()
     End Sub
 
     Private Sub ValueBox2_KeyDown(sender As Object, e As KeyEventArgs) Handles ValueBox2.KeyDown
@@ -127,8 +127,8 @@ Public Class Form2
             If CInt(ValueBox2.Text) <= 0 Or CInt(ValueBox2.Text) > TrackBar2.Maximum Then Exit Sub
             Try
                 Form1.ctrl1 = CInt(ValueBox2.Text)
-                Form1.myRefersh()
-                ' Setting Value from code does not raise Scroll. That is why ctrl1 and myRefersh
+                Form1.myRefresh()
+                ' Setting Value from code does not raise Scroll. That is why ctrl1 and myRefresh
                 ' are updated here directly instead of through TrackBar2_Scroll.
                 Me.TrackBar2.Value = CInt(ValueBox2.Text)
             Catch ex As Exception
