@@ -739,7 +739,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub UsersGuideToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersGuideToolStripMenuItem.Click
+    Private Sub UsersGuideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsersGuideToolStripMenuItem.Click
         If set001 = "1" Then
             System.Diagnostics.Process.Start("http://www.apps-site.example/quicktime/eng/quickkut/usersguide.php") 'Browser not shown yet
         Else
@@ -749,7 +749,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub VersionHistoryToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VersionHistoryToolStripMenuItem.Click
+    Private Sub VersionHistoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VersionHistoryToolStripMenuItem.Click
         If set001 = "1" Then
             System.Diagnostics.Process.Start("http://www.apps-site.example/quicktime/eng/quickkut.php#history") 'Browser not shown yet
         Else
@@ -759,7 +759,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub SupportToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SupportToolStripMenuItem.Click
+    Private Sub SupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SupportToolStripMenuItem.Click
         If set001 = "1" Then
             System.Diagnostics.Process.Start("http://support.apps-site.example/?p=2304") 'Browser not shown yet
         Else

@@ -158,11 +158,10 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' The Handles clause ties this method to ComboBox2b, whatever its name says. The index checks
-    ''' must follow the item order in the designer list: 0 is the "- Color -" prompt, 1 is "Custom
-    ''' color", and 2 to 60 are the named colours.
+    ''' The index checks must follow the item order in the designer list: 0 is the "- Color -"
+    ''' prompt, 1 is "Custom color", and 2 to 60 are the named colours.
     ''' </summary>
-    Private Sub ComboBox2a_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2b.SelectedIndexChanged
+    Private Sub ComboBox2b_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2b.SelectedIndexChanged
         ' If the dialog is cancelled, the swatch keeps its previous colour while the list still
         ' shows "Custom color". Picking that entry again raises no SelectedIndexChanged, so
         ' another entry must be chosen first.
@@ -301,7 +300,7 @@ Public Class Form2
     ''' The same index-to-colour mapping as for ComboBox2b applies here, tied to ComboBox2a. Any
     ''' change to the item list must be made in both lists and both handlers.
     ''' </summary>
-    Private Sub ComboBox2a_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2a.SelectedIndexChanged
+    Private Sub ComboBox2a_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2a.SelectedIndexChanged
         If ComboBox2a.SelectedIndex = 1 Then
             ' This is set whether the dialog ends with OK or Cancel.
             Form1.PaintBox1.Text = 0
