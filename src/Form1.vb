@@ -262,14 +262,13 @@ Public Class Form1
                 End If
 
                 'Limit TrackBar2 value
-                Dim mSize2 As String = Math.Min(ctrl3, ctrl4)
-                Dim myTYPE As Integer = CInt(mSize2)
+                Dim maxCorner As Integer = Math.Min(ctrl3, ctrl4)
                 Form2.TrackBar2.Minimum = 1
-                Form2.TrackBar2.Maximum = myTYPE
+                Form2.TrackBar2.Maximum = maxCorner
 
                 Form2.TrackBar2.Value = ctrl1
                 Form2.ValueBox2.Text = ctrl1
-                Form2.Label2.Text = "Max: " & myTYPE
+                Form2.Label2.Text = "Max: " & maxCorner
 
             Catch ex As System.IO.FileNotFoundException
                 MsgBox(AppTitle & " cannot locate the selected file.")
@@ -455,14 +454,13 @@ Public Class Form1
             End If
 
             'Limit TrackBar2 value
-            Dim mSize2 As String = Math.Min(ctrl3, ctrl4)
-            Dim myTYPE As Integer = CInt(mSize2)
+            Dim maxCorner As Integer = Math.Min(ctrl3, ctrl4)
             Form2.TrackBar2.Minimum = 1
-            Form2.TrackBar2.Maximum = myTYPE
+            Form2.TrackBar2.Maximum = maxCorner
 
             Form2.TrackBar2.Value = ctrl1
             Form2.ValueBox2.Text = ctrl1
-            Form2.Label2.Text = "Max: " & myTYPE
+            Form2.Label2.Text = "Max: " & maxCorner
 
         Catch ex As System.IO.FileNotFoundException
             MsgBox(AppTitle & " cannot locate the selected file.")
@@ -543,14 +541,13 @@ Public Class Form1
             End If
 
             'Limit TrackBar2 value
-            Dim mSize2 As String = Math.Min(ctrl3, ctrl4)
-            Dim myTYPE As Integer = CInt(mSize2)
+            Dim maxCorner As Integer = Math.Min(ctrl3, ctrl4)
             Form2.TrackBar2.Minimum = 1
-            Form2.TrackBar2.Maximum = myTYPE
+            Form2.TrackBar2.Maximum = maxCorner
 
             Form2.TrackBar2.Value = ctrl1
             Form2.ValueBox2.Text = ctrl1
-            Form2.Label2.Text = "Max: " & myTYPE
+            Form2.Label2.Text = "Max: " & maxCorner
 
         Catch ex As System.IO.FileNotFoundException
             MsgBox(AppTitle & " cannot locate the selected file.")
