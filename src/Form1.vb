@@ -43,7 +43,7 @@ Public Class Form1
         End If
 
 
-        'DocFolder
+        'Company folder
         Dim FolderPath1 As String = Path.GetFullPath(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\" & CompanyFolder)
         ' FolderPath2 nests inside FolderPath1, so the parent folder is checked and created first.
         Dim Folder1Exists As Boolean = System.IO.Directory.Exists(FolderPath1)
@@ -51,43 +51,37 @@ Public Class Form1
             My.Computer.FileSystem.CreateDirectory(FolderPath1)
         End If
 
-        'App FolderA
+        'App folder
         Dim FolderPath2 As String = Path.GetFullPath(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\" & CompanyFolder & "\" & AppFolder)
         Dim Folder2Exists As Boolean = System.IO.Directory.Exists(FolderPath2)
         If Not Folder2Exists Then
             My.Computer.FileSystem.CreateDirectory(FolderPath2)
         End If
 
-        '01_CreateSettings
         CreateSettings()
 
-        '0247 Let's fix app title and version number...
         Me.Text = AppTitle
 
-        '02_ReadSettings()
         ReadSettings()
         ' This must follow ReadSettings, which fills set0a and set0b. CInt raises an error if
         ' either is empty or not numeric, and Load has no handler for it.
         Me.Left = CInt(set0a)
         Me.Top = CInt(set0b)
 
-        '0255 SET003
         If set003 = "" Or set003 = "0" Then
             ' An empty value or "0" means no folder has been chosen, so the Desktop is used.
             set003 = Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop)
         End If
 
-        '0257
         OpenToolStripMenuItem.Enabled = False
         ' These stay off until their conditions are met: IndexBox1_TextChanged controls Open,
         ' Form2Box1_TextChanged controls Properties, and Timer2 controls Export.
         PropertiesToolStripMenuItem.Enabled = False
         ExportToolStripMenuItem.Enabled = False
 
-        '0309
         Label1.Text = "Please select a frame"
 
-        '0922 Add to ListView
+        'Add to ListView
         ImageList1.Images.Add("imagekey1", My.Resources.Frame01)
         ' Item index 0 is Ellipse and index 1 is Round rectangle. IndexBox1 holds that index as
         ' text, and every drawing branch tests "0" or "1", so the order of these Add calls must
@@ -97,7 +91,7 @@ Public Class Form1
         ListView1.Items.Add("Ellipse", "imagekey1")
         ListView1.Items.Add("Round rectangle", "imagekey2")
 
-        '1126 New canvas size
+        'New canvas size
         Dim CanvasSizeW = Me.Width - 40
         ' The canvas keeps a 40 px horizontal and 100 px vertical margin, so an 800x500 window
         ' gives a 760x400 canvas. Load, Resize and ResizeEnd use the same margins and must stay in
@@ -107,7 +101,7 @@ Public Class Form1
         SplitContainer1.Height = CanvasSizeH
         Label3.Text = "Canvas size: " & CanvasSizeW & " x " & CanvasSizeH & " px"
 
-        'Set zoom level accordingly 1046
+        'Set zoom level accordingly
         ComboBox1.SelectedIndex = 9
     End Sub
     ''' <summary>
@@ -391,7 +385,6 @@ Public Class Form1
     ''' the round rectangle. It also places a first-time Form2 at the main window's left edge.
     ''' </summary>
     Private Sub PropertiesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PropertiesToolStripMenuItem.Click
-        '0927 New for properties display
         Try
             Dim SourceImage As Image = Image.FromFile(myFName)
             WidthBox1.Text = SourceImage.Width
@@ -484,7 +477,6 @@ Public Class Form1
                 Dim OldImage2 As Image = Form2.PictureBox2.Image
                 PictureBox1.Refresh()
 
-                'Changes for 1.1.2b
                 If IndexBox1.Text = "0" Then
                     PictureBox1.Image = Rescale(xEllipse(SourceImage, 0, 0, ctrl3, ctrl4, InterpolationMode.HighQualityBicubic), CInt(WidthBox1.Text), CInt(HeightBox1.Text), InterpolationMode.HighQualityBicubic)
                     Form2.PictureBox2.Image = Rescale(xEllipse(SourceImage, 0, 0, ctrl3, ctrl4, InterpolationMode.HighQualityBicubic), Form2.Panel2.Width, Form2.Panel2.Height, InterpolationMode.HighQualityBicubic)
@@ -767,7 +759,6 @@ Public Class Form1
     End Sub
 
     Private Sub PreferencesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreferencesToolStripMenuItem.Click
-        '0845reg 11/15/10
         Try
             Dim xmlDoc As XmlDocument = New XmlDocument
             xmlDoc.XmlResolver = Nothing
@@ -908,7 +899,6 @@ Public Class Form1
     '==================================================================================================================================
 
 #Region "Export menu functions"
-    'Export 0_1238am
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         'ExportToolStripMenuItem.Enabled
