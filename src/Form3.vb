@@ -84,10 +84,10 @@ Public Class Form3
     ''' opening.
     ''' </summary>
     Private Sub Form3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Form1.Form3Box1.Text = CStr("0")
+        Form1.Form3Box1.Text = "0"
         Form1.Form3LBox1.Text = CStr(Me.Left)
         Form1.Form3TBox1.Text = CStr(Me.Top)
-        If Form1.Form2Box1.Text = CStr("1") then Form2.Show()
+        If Form1.Form2Box1.Text = "1" then Form2.Show()
     End Sub
 
     Private Sub Form3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -242,7 +242,7 @@ gosave:
 #End Region
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim folderFound As Object, formatChosen As Object
+        Dim folderFound As Integer, formatChosen As Integer
         ' Directory.Exists returns False for an empty path, so Export stays off until a folder is
         ' set.
         If Directory.Exists(FolderBox3.Text) Then folderFound = 1 Else folderFound = 0
