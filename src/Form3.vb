@@ -133,7 +133,7 @@ Public Class Form3
             .AddExtension = True: .CheckPathExists = True : .CreatePrompt = False : .OverwritePrompt = True
             .ValidateNames = True : .ShowHelp = False : .FileName = FileBox3.Text
             If RadioButtonB1.Checked = True Then
-                savefile.Filter = "Image files (*.bpm)|*.bmp" : ExtBox3.Text = "bmp"
+                savefile.Filter = "Image files (*.bmp)|*.bmp" : ExtBox3.Text = "bmp"
             ElseIf RadioButtonB2.Checked = True Then
                 savefile.Filter = "Image files (*.jpg)|*.jpg" : ExtBox3.Text = "jpg"
             ElseIf RadioButtonB3.Checked = True Then
